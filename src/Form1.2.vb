@@ -13,13 +13,6 @@ Partial Public Class Form1
     ''' </summary>
     Private ReadOnly JST_T As Date = Date.Now
 
-    ''' <summary>
-    ''' ANSI FindWindow. The handle is returned as Integer, and it is zero when no window matches.
-    ''' </summary>
-    Declare Function FindWindow32 Lib "user32.dll" Alias "FindWindowA" (
-                                                       ByVal cName As String,
-                                                       ByVal wName As String) As Integer
-
     Private Const THW_QSL As Integer = 10
     Private Const THW_TEISEI As Integer = 20
     Private Const THW_Get_CALL As Integer = 100

@@ -162,7 +162,7 @@ Partial Public Class Form1
     ''' before sending to the result. Passing Nothing for either name matches any class or any
     ''' title. String arguments go out as ANSI text.
     ''' </summary>
-    Declare Function FindWindow32 Lib "user32.dll" Alias "FindWindowA" (ByVal cName As String, ByVal wName As String) As Integer
+    Declare Function FindWindow32 Lib "user32.dll" Alias "FindWindowA" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal cName As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal wName As String) As Integer
     ''' <summary>
     ''' SendMessage blocks until the target window's procedure returns, so a hung receiver hangs
     ''' this thread too. The COPYDATASTRUCT and the buffer its lpData points to must stay valid
