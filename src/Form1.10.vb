@@ -819,7 +819,10 @@ Partial Public Class Form1
         ''--------------------------------------------------------------------------------------
 
         'WebLoad
-        PictureBox1.LoadAsync(TextBox2.Text)
+        ' Mono shows InitialImage while it loads; keeping the drawn card there holds it in
+        ' PictureBox1.Image until the picture is back, as .NET does.
+        PictureBox1.InitialImage = PictureBox1.Image
+        PictureBox1.LoadAsync(TextBox2.Text.Replace("\", IO.Path.DirectorySeparatorChar))
 
     End Sub    ''QSLp_Print_SET
 

@@ -340,7 +340,7 @@ Partial Public Class Form1
 
             ' If PictureBox1 has no image this throws, the message below is shown, and F_QSLp_Name
             ' is left unchanged.
-            PictureBox1.Image.Save(QSLpSaveAD & TextBox14.Text & ".jpg",
+            PictureBox1.Image.Save((QSLpSaveAD & TextBox14.Text & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar),
                                Imaging.ImageFormat.Jpeg)
 
             F_QSLp_Name = TextBox14.Text & ".jpg"

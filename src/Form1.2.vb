@@ -183,7 +183,7 @@ Partial Public Class Form1
             .SizeMode = PictureBoxSizeMode.StretchImage
             ' LoadAsync returns before the image is loaded, so the picture may still be empty when
             ' the statements after it run.
-            .LoadAsync(TextBox2.Text)
+            .LoadAsync(TextBox2.Text.Replace("\", IO.Path.DirectorySeparatorChar))
             .Location = New Point(0, 0)
             .BringToFront()
             .Invalidate()
@@ -261,7 +261,7 @@ Partial Public Class Form1
         If QSL_Rem1Y > 150 Then
             QSL_Rem1Y = 25
         End If
-        If QSL_Rem1Y < 420 Then
+        If QSL_Rem1Y < 0 Then
             QSL_Rem1Y = 25
         End If
         'JCC_Rem

@@ -435,7 +435,7 @@ Partial Public Class Form1
                 ' The chosen picture is re-encoded as JPEG into Q513_QSL.jpg in the startup
                 ' folder, which is the default file offered above.
                 Dim b_image As New Bitmap(F11)    'イメージを保存する
-                b_image.Save(F22, System.Drawing.Imaging.ImageFormat.Jpeg)
+                b_image.Save(F22.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
                 Refresh()
             End If
 

@@ -592,7 +592,8 @@ Partial Public Class Form1
             QSL_PictureBox15.Width = 45
             QSL_PictureBox15.Height = THW_TEISEI
 
-            ' The offset (325, 28) must match the one subtracted in MouseUP for box 15.
+            ' The offset (325, 28) must match the one subtracted in MouseUP and MouseMove for
+            ' box 15.
             QSL_PictureBox15.Location = New Point(QSL_M1X + 325, QSL_M1Y + 28)
 
             Dim qslrsty As System.Drawing.FontStyle
@@ -698,7 +699,7 @@ Partial Public Class Form1
                 If e.Button = Windows.Forms.MouseButtons.Left Then
                     .Location = PointToClient(Cursor.Position) - QSL_PictureBox15_NewSize
                     QSL_M1X = QSL_PictureBox15.Location.X - 325
-                    QSL_M1Y = QSL_PictureBox15.Location.Y - 38
+                    QSL_M1Y = QSL_PictureBox15.Location.Y - 28
                     QSL_PictureBoxM1.Location = New Point(QSL_M1X, QSL_M1Y)
                     Refresh()
                 End If
