@@ -80,6 +80,24 @@ Friend Module Ui
         Next
     End Sub
 
+    Private Declare Function dup Lib "libc" (fd As Integer) As Integer
+    Private Declare Function dup2 Lib "libc" (fd As Integer, fd2 As Integer) As Integer
+
+    ''' <summary>What native code, such as HAMLOG's stand-in, writes on stderr while the action runs.</summary>
+    Public Function StandardError(action As Action) As String
+        Dim file As String = Path.GetTempFileName()
+        Dim saved As Integer = dup(2)
+        Using capture As New FileStream(file, FileMode.Append)
+            dup2(capture.SafeFileHandle.DangerousGetHandle().ToInt32(), 2)
+            Try
+                action()
+            Finally
+                dup2(saved, 2)
+            End Try
+        End Using
+        Return IO.File.ReadAllText(file)
+    End Function
+
     ''' <summary>Raises a mouse event ("MouseClick", "MouseDown", "MouseMove", "MouseUp") on a control.</summary>
     Public Sub Mouse(control As Control, kind As String, Optional button As MouseButtons = MouseButtons.Left, Optional x As Integer = 5, Optional y As Integer = 5)
         GetType(Control).GetMethod("On" & kind, BindingFlags.NonPublic Or BindingFlags.Instance).

@@ -5,7 +5,7 @@
  *                       the contact in HAMLOG_QSO, one field a line, sent back to the caller's window.
  *   SetForegroundWindow non-zero for a window.
  * The answer goes through Mono's own System.Windows.Forms.XplatUI.SendMessage, found with the Mono
- * embedding API in the running process, so it reaches Form1.WndProc as HAMLOG's reply would. */
+ * embedding API in the calling thread's domain, so it reaches Form1.WndProc as HAMLOG's reply would. */
 #include <dlfcn.h>
 #include <stdint.h>
 #include <stdio.h>
@@ -64,17 +64,16 @@ static char *read_qso(const char *path) {
 
 /* Sends WM_COPYDATA to a window of the running program through XplatUI.SendMessage. */
 static void reply(int32_t window, COPYDATASTRUCT *data) {
-    void *(*get_root_domain)(void) = dlsym(RTLD_DEFAULT, "mono_get_root_domain");
-    void *(*thread_attach)(void *) = dlsym(RTLD_DEFAULT, "mono_thread_attach");
+    void *(*domain_get)(void) = dlsym(RTLD_DEFAULT, "mono_domain_get");
     void *(*image_loaded)(const char *) = dlsym(RTLD_DEFAULT, "mono_image_loaded");
     void *(*class_from_name)(void *, const char *, const char *) = dlsym(RTLD_DEFAULT, "mono_class_from_name");
     void *(*method_from_name)(void *, const char *, int) = dlsym(RTLD_DEFAULT, "mono_class_get_method_from_name");
     void *(*runtime_invoke)(void *, void *, void **, void **) = dlsym(RTLD_DEFAULT, "mono_runtime_invoke");
-    if (!get_root_domain || !thread_attach || !image_loaded || !class_from_name || !method_from_name || !runtime_invoke) {
-        fprintf(stderr, "TThwin: not running under Mono, no reply\n");
+    /* The caller's own application domain: the form's XplatUI lives there. */
+    if (!domain_get || !image_loaded || !class_from_name || !method_from_name || !runtime_invoke || !domain_get()) {
+        fprintf(stderr, "TThwin: not called from Mono, no reply\n");
         return;
     }
-    thread_attach(get_root_domain());
     void *image = image_loaded("System.Windows.Forms");
     void *xplatui = image ? class_from_name(image, "System.Windows.Forms", "XplatUI") : NULL;
     void *send = xplatui ? method_from_name(xplatui, "SendMessage", 4) : NULL;
