@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: CollectionBehavior(DisableTestParallelization:=True, MaxParallelThreads:=1)>
 
 ''' <summary>
 ''' Opens Form1 as the program does, in the program's folder (Application.StartupPath, which under
@@ -60,25 +60,34 @@ Friend Module Ui
         Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
 
+    Private ReadOnly Answered As New HashSet(Of Form)
+
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
-        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Form1).ToArray()
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Form1 And f.Visible And Not Answered.Contains(f)).ToArray()
+            Answered.Add(dialog)
             If dialog.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(Field(dialog, "msgbox_text")))
-                CType(Field(dialog, "buttons"), Button())(0).PerformClick()
+                Press(dialog, CType(Field(dialog, "buttons"), Button())(0))
             ElseIf dialog.GetType().Name = "DialogForm" Then
                 Dim owner As Object = Field(dialog, "owner")
                 If Answer Is Nothing Then
-                    CType(Field(owner, "cancelButton"), Button).PerformClick()
+                    Press(dialog, Field(owner, "cancelButton"))
                 ElseIf TypeOf owner Is ColorDialog Then
                     CType(Field(owner, "selectedColorPanel"), Panel).BackColor = CType(Answer, Color)
-                    CType(Field(owner, "okButton"), Button).PerformClick()
+                    Press(dialog, Field(owner, "okButton"))
                 Else
                     CType(Field(owner, "fileNameComboBox"), ComboBox).Text = CStr(Answer)
-                    CType(Field(owner, "openSaveButton"), Button).PerformClick()
+                    Press(dialog, Field(owner, "openSaveButton"))
                 End If
             End If
         Next
     End Sub
+
+    ''' <summary>The picture this process put on the X clipboard: Mono offers it to other programs but cannot read it back.</summary>
+    Public Function ClipboardImage() As Image
+        Dim x11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Return CType(Field(x11.GetField("Clipboard", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), "image_source"), Image)
+    End Function
 
     Private Declare Function dup Lib "libc" (fd As Integer) As Integer
     Private Declare Function dup2 Lib "libc" (fd As Integer, fd2 As Integer) As Integer
@@ -97,6 +106,11 @@ Friend Module Ui
         End Using
         Return IO.File.ReadAllText(file)
     End Function
+
+    ''' <summary>Clicks a dialog's button after this tick, so that a box the click opens is answered too.</summary>
+    Private Sub Press(dialog As Form, button As Object)
+        dialog.BeginInvoke(New Action(AddressOf CType(button, Button).PerformClick))
+    End Sub
 
     ''' <summary>Raises a mouse event ("MouseClick", "MouseDown", "MouseMove", "MouseUp") on a control.</summary>
     Public Sub Mouse(control As Control, kind As String, Optional button As MouseButtons = MouseButtons.Left, Optional x As Integer = 5, Optional y As Integer = 5)
