@@ -60,11 +60,13 @@ Friend Module Ui
         Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
 
-    Private ReadOnly Answered As New HashSet(Of Form)
+    Private ReadOnly Answered As New Dictionary(Of Form, Date)
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
-        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Form1 And f.Visible And Not Answered.Contains(f)).ToArray()
-            Answered.Add(dialog)
+        ' A message box is answered once; a dialog again while it stays open, as it may still be filling itself.
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Form1 And f.Visible).ToArray()
+            If Answered.ContainsKey(dialog) AndAlso (dialog.GetType().Name = "MessageBoxForm" OrElse Date.Now < Answered(dialog).AddMilliseconds(500)) Then Continue For
+            Answered(dialog) = Date.Now
             If dialog.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(Field(dialog, "msgbox_text")))
                 Press(dialog, CType(Field(dialog, "buttons"), Button())(0))
