@@ -64,7 +64,7 @@ Friend Module Ui
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         ' A message box is answered once; a dialog again while it stays open, as it may still be filling itself.
-        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Form1 And f.Visible).ToArray()
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Form1 And f.Modal).ToArray()
             If Answered.ContainsKey(dialog) AndAlso (dialog.GetType().Name = "MessageBoxForm" OrElse Date.Now < Answered(dialog).AddMilliseconds(500)) Then Continue For
             Answered(dialog) = Date.Now
             If dialog.GetType().Name = "MessageBoxForm" Then
