@@ -1,6 +1,4 @@
 Public Class CardTests
-    Private Shared ReadOnly Settings As String() = {"MyCALL=JA1XYZ", "Hamlog_hdb=/home/ham/Hamlogw.hdb", "Pass=secret"}
-
     <Fact>
     Public Sub LoadPicShowsTheChosenPictureAndCopiesItToTheDefault()
         Dim chosen As String = Path.Combine(Path.GetTempPath(), "card-blue.png")

@@ -1,6 +1,4 @@
 Public Class HamlogTests
-    Private Shared ReadOnly Settings As String() = {"MyCALL=JA1XYZ", "Hamlog_hdb=/home/ham/Hamlogw.hdb", "Pass=secret"}
-
     <Fact>
     Public Sub GetPutsAJapaneseContactOnTheCardWithItsStoredAddress()
         Dim form = Open(Settings)

@@ -1,6 +1,4 @@
 Public Class LayoutTests
-    Private Shared ReadOnly Settings As String() = {"MyCALL=JA1XYZ", "Hamlog_hdb=/home/ham/Hamlogw.hdb", "Pass=secret"}
-
     ''' <summary>Drags a text area with the left button so that its grab point ends at the form point.</summary>
     Private Shared Sub Drag(form As Form1, area As Control, target As Point)
         Mouse(area, "MouseDown")

@@ -2,8 +2,8 @@ Imports System.Text.RegularExpressions
 
 Public Class MailTests
     Private Shared Function Settings(smtp As MailResponder, ParamArray more As String()) As String()
-        Return {"MyCALL=JA1XYZ", "Hamlog_hdb=/home/ham/Hamlogw.hdb", "EmailAD=ja1xyz@example.jp", "EmailSMTP=127.0.0.1",
-                "SMTP_No=" & smtp.Port, "SSL_ON_OFF=OFF", "EmailUser=ja1xyz", "Pass=secret", "POP3CH=False"}.Concat(more).ToArray()
+        Return Ui.Settings.Concat({"EmailAD=ja1xyz@example.jp", "EmailSMTP=127.0.0.1", "SMTP_No=" & smtp.Port,
+                                   "SSL_ON_OFF=OFF", "EmailUser=ja1xyz", "POP3CH=False"}).Concat(more).ToArray()
     End Function
 
     ''' <summary>Gets the sample contact from HAMLOG and gives it an address.</summary>

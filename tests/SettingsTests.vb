@@ -1,6 +1,4 @@
 Public Class SettingsTests
-    Private Shared ReadOnly Settings As String() = {"MyCALL=JA1XYZ", "Hamlog_hdb=/home/ham/Hamlogw.hdb", "Pass=secret"}
-
     <Fact>
     Public Sub CloseWritesTheSettingsAndPositionsThatTheNextStartReads()
         Dim form = Open(Settings)

@@ -12,6 +12,8 @@ Friend Module Ui
     Public ReadOnly Cfg As String = Path.Combine(Folder, "Q513_1010p.cfg")
     Public ReadOnly Qso As String = Path.Combine(Folder, "qso.txt")
     Public Const Title As String = "Q513_1010p   Ver2025.05.25"
+    ''' <summary>The cfg lines most tests start from: a call sign, a HAMLOG path and a mail password.</summary>
+    Public ReadOnly Settings As String() = {"MyCALL=JA1XYZ", "Hamlog_hdb=/home/ham/Hamlogw.hdb", "Pass=secret"}
 
     ''' <summary>The text of every message box the program showed since Open.</summary>
     Public ReadOnly Messages As New List(Of String)
