@@ -68,6 +68,7 @@ Friend Module Ui
         ' A message box is answered once; a dialog again while it stays open, as it may still be filling itself.
         For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Form1 And f.Modal).ToArray()
             If Answered.ContainsKey(dialog) AndAlso (dialog.GetType().Name = "MessageBoxForm" OrElse Date.Now < Answered(dialog).AddMilliseconds(500)) Then Continue For
+            If dialog.GetType().Name = "DialogForm" AndAlso TypeOf Field(dialog, "owner") Is FileDialog AndAlso Not Filled(CType(Field(dialog, "owner"), FileDialog)) Then Continue For
             Answered(dialog) = Date.Now
             If dialog.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(Field(dialog, "msgbox_text")))
@@ -86,6 +87,24 @@ Friend Module Ui
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' Whether a file dialog is done filling itself: its list is made and each picture in it has its
+    ''' thumbnail, drawn by a thread of Mono's that holds a lock while it waits for this one. A button
+    ''' pressed before that waits for the same lock, and the two never go on.
+    ''' </summary>
+    Private Function Filled(dialog As FileDialog) As Boolean
+        Dim view As ListView = CType(Field(dialog, "mwfFileView"), ListView)
+        Dim thumbnails As Object = Field(view, "thumbCreator")
+        Dim entry As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.FSEntry")
+        Dim waiting = Function(item As Object) CBool(entry.GetMethod("IsImageFile", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item.FSEntry, Nothing)) AndAlso
+                          Field(item.FSEntry, "<Image>k__BackingField") Is Nothing
+        If thumbnails Is Nothing OrElse view.Items.Cast(Of Object)().Any(waiting) Then Return False
+        Dim drawing As Object = Field(thumbnails, "lockobject")
+        If Not Threading.Monitor.TryEnter(drawing) Then Return False
+        Threading.Monitor.Exit(drawing)
+        Return True
+    End Function
 
     ''' <summary>The picture this process put on the X clipboard: Mono offers it to other programs but cannot read it back.</summary>
     Public Function ClipboardImage() As Image
