@@ -181,6 +181,12 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    ' Mono's Refresh repaints only the form's direct children; the card's areas are PictureBox1's.
+    Public Overrides Sub Refresh()
+        MyBase.Refresh()
+        PictureBox1.Refresh()
+    End Sub
+
     'HamData
     Private Sub HamData()
         Try
