@@ -86,6 +86,7 @@ Partial Public Class Form1
             ''-------------------------------
             'オブジェクトの破棄
             myPen.Dispose()
+            solidBrush1.Dispose()
         Catch ex As Exception
             MessageBox.Show("PictureBox1_Error !! QSL_Waku_Yakituke" & vbCrLf & "Error:" & ex.Message)
         End Try
@@ -122,6 +123,7 @@ Partial Public Class Form1
             _graphics.DrawLine(myPen, QSL_M1X + 310, QSL_M1Y + 0, QSL_M1X + 310, QSL_M1Y + 50)  '枠下部縦線
             'オブジェクトの破棄
             myPen.Dispose()
+            solidBrush1.Dispose()
         Catch ex As Exception
             ' Any failure in the grid block, such as a bad width value, skips the rest of the
             ' grid, but the text fields below are still drawn.
@@ -190,6 +192,7 @@ Partial Public Class Form1
                 _graphics.DrawString(s, font2, solidBrush1, QSL_Rem1X, QSL_Rem1Y)
 
             End Using
+            font1.Dispose() : solidBrush1.Dispose() : solidBrush2.Dispose()
         Catch ex As Exception
             MessageBox.Show("QSL_Rem_PictureBox1_Yakituke_Error !!" & vbCrLf & "Error:" & ex.Message)
 
@@ -237,6 +240,7 @@ Partial Public Class Form1
                 _graphics.DrawString(s, font2, solidBrush2, QSL_JCC1X, QSL_JCC1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_QTH_PictureBox1_Yakituke_Error !!" & vbCrLf & "Error:" & ex.Message)
@@ -278,6 +282,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSLMy_TextBox1.Text, font2, solidBrush2, QSL_M1X, QSL_M1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_My_PictureBox1_Yakituke_Error !!" & vbCrLf & "Error:" & ex.Message)
@@ -318,6 +323,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSLGL_TextBox1.Text, font2, solidBrush2, _pictureLeft, _pictureTop)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSLGL_PictureBox1_Yakituke_Error !!" & vbCrLf & "Error:" & ex.Message)
@@ -356,6 +362,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox1.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox1_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -393,6 +400,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox11.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox11_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -429,6 +437,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox2.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox2_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -466,6 +475,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox12.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox12_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -503,6 +513,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox3.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox3_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -539,6 +550,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox13.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox13_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -575,6 +587,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox4.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox4_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -612,6 +625,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox14.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox14_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -648,6 +662,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox5.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox5_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -684,6 +699,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSL_TextBox15.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox15_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -720,6 +736,7 @@ Partial Public Class Form1
                 _graphics.DrawString(QSLCof_TextBox1.Text, font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSLCof_PictureBox1_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -759,6 +776,7 @@ Partial Public Class Form1
                 _graphics.DrawString("ToRadio " & QSLUr_TextBox1.Text & "  ", font2, solidBrush2, QSLTo1X, QSLTo1Y)
 
             End Using
+            font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_UR_PictureBox1_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)
@@ -812,6 +830,7 @@ Partial Public Class Form1
                 _graphics.DrawString(s, font2, solidBrush1, RIGX1, RIGY1)
 
             End Using
+            font1.Dispose() : solidBrush1.Dispose() : solidBrush2.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSLTIG_PictureBox1_YakitukeError !!" & vbCrLf & "Error:" & ex.Message)

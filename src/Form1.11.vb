@@ -159,8 +159,8 @@ Partial Public Class Form1
             cds.lpData = TextBox19.Text                                                        'TextBox19のデータ受け渡し
 
             Dim yesno As Integer = SendMessage(CType(hw_tt, Integer), WM_COPYDATA, CType(Handle, Integer), cds)
-            SetForegroundWindow(yesno)
-            If yesno > 0 Then SetForegroundWindow(yesno)
+            SetForegroundWindow(hw_tt)
+            If yesno > 0 Then SetForegroundWindow(hw_tt)
             Sleep(THW_Get_CALL)
 
             ' SendKeys goes to whichever window has focus. Hamlog must therefore be in front, and
@@ -172,7 +172,7 @@ Partial Public Class Form1
             Sleep(THW_Get_CALL)
             SendKeys.Send("%(y)")
             Sleep(500)
-            SetForegroundWindow(yesno)
+            SetForegroundWindow(hw_tt)
             'QSL Email 完了後にHamlogを編集状態にする　最後
             SendKeys.Send("{ESC}")
 
@@ -444,6 +444,7 @@ Partial Public Class Form1
             '▼QSL Email完了後にHamlogを編集状態にする
             Dim hw_tt As Integer
             hw_tt = FindWindow32("TThwin", Nothing)
+            If hw_tt < 1 Then Exit Sub
 
             Dim Sp_21 As String = " "                      'スペース文字
             Dim D_value As String = vbCrLf                 '改行文字
@@ -459,7 +460,7 @@ Partial Public Class Form1
             cds.lpData = TextBox19.Text                                                        'TextBox19のデータ受け渡し
 
             Dim yesno As Integer = SendMessage(CType(hw_tt, Integer), WM_COPYDATA, CType(Handle, Integer), cds)
-            SetForegroundWindow(yesno)
+            SetForegroundWindow(hw_tt)
             SendKeys.Send("{ESC}")
             ' This marks Hamlog as back in edit mode. HamData reads this flag but leaves it
             ' unchanged.

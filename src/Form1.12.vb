@@ -98,12 +98,12 @@ Partial Public Class Form1
 
     Private Sub SMTP_MAIL()
 
-
+        Dim sndMessage As System.Net.Mail.MailMessage = Nothing
         Try
 
             ' Arguments are from, to, subject and body: sender TextBox22, recipient TextBox16,
             ' subject TextBox14 set by QSLp_SAVE_SET, and body "de_" plus the operator's call.
-            Dim sndMessage As New System.Net.Mail.MailMessage( _
+            sndMessage = New System.Net.Mail.MailMessage( _
                 TextBox22.Text, TextBox16.Text, TextBox14.Text, "de_" & QSLMy_TextBox1.Text)
 
             Dim fss As String = Application.StartupPath & "\QSLp\" & E_QSLp_Name
@@ -157,6 +157,7 @@ Partial Public Class Form1
 
                 'メッセージの送信
                 sc.Send(sndMessage) '
+                sc.Dispose()
             End If
 
             If ComboBox3.Text = "OFF" Then
@@ -177,10 +178,11 @@ Partial Public Class Form1
 
                 'メッセージの送信
                 sc.Send(sndMessage) '
+                sc.Dispose()
             End If
 
-            ' Disposing releases the attachment's open handle on the JPEG. If Send throws, this
-            ' line and the copy to the sender are both skipped.
+            ' Disposing releases the attachment's open handle on the JPEG. If Send throws, the
+            ' copy to the sender is skipped and Finally releases it.
             sndMessage.Dispose()
 
             System.Threading.Thread.Sleep(500)
@@ -193,6 +195,8 @@ Partial Public Class Form1
 
         Catch ex As Exception
             MessageBox.Show("SMTP MAIL()          Error ! !" & "SMTP_MAIL()" & vbCrLf & "Error:" & ex.Message)
+        Finally
+            If sndMessage IsNot Nothing Then sndMessage.Dispose()
         End Try
 
         Try
@@ -215,10 +219,11 @@ Partial Public Class Form1
         ' Lets the form repaint between the two sends, since everything runs on the UI thread.
         My.Application.DoEvents()
 
+        Dim sndMessage As System.Net.Mail.MailMessage = Nothing
         Try
             ' Sends the same card to the sender's own address, using the same server settings,
             ' subject and attachment.
-            Dim sndMessage As New System.Net.Mail.MailMessage() _
+            sndMessage = New System.Net.Mail.MailMessage() _
             With {
                 .From = New System.Net.Mail.MailAddress(
                 TextBox22.Text)
@@ -270,6 +275,7 @@ Partial Public Class Form1
                 sc.Timeout = 10000
 
                 sc.Send(sndMessage) '
+                sc.Dispose()
             End If
 
             If ComboBox3.Text = "OFF" Then
@@ -284,6 +290,7 @@ Partial Public Class Form1
                 sc.Timeout = 10000
 
                 sc.Send(sndMessage) '
+                sc.Dispose()
             End If
             System.Threading.Thread.Sleep(500)
 
@@ -292,6 +299,8 @@ Partial Public Class Form1
 
         Catch ex As Exception
             MessageBox.Show("Error:TO_MAIL()" & ex.Message)
+        Finally
+            If sndMessage IsNot Nothing Then sndMessage.Dispose()
         End Try
 
     End Sub

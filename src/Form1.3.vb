@@ -15,6 +15,7 @@ Partial Public Class Form1
         Dim line As String
         Dim Lines(256) As String
         Dim Pointer As String = "="
+        Dim Created As Boolean = False
         Try
             ' This is the name the old file is moved to when its version differs from the caption.
             LastVer_1 = "Q513_1010p_VerXXxxxxxx.cfg"
@@ -69,7 +70,12 @@ Partial Public Class Form1
                     Case "EmailUser"
                         TextBox28.Text = Lines(1)
                     Case "Pass"
-                        TextBox23.Text = Lines(1)
+                        Try
+                            TextBox23.Text = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(Lines(1)), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+                        Catch ex As Exception
+                            ' A password written before it was encrypted is read as it stands.
+                            TextBox23.Text = Lines(1)
+                        End Try
                     Case "PassXX"
                         CheckBox5.Checked = Lines(1)
                     Case "POP3CH"
@@ -283,13 +289,17 @@ Partial Public Class Form1
                 result = MessageBox.Show("Q513_1010p.cfg の設定ファイルが確認できません。 " + Chr(13) + Chr(10) + "Q513_1010p.cfg ファイルを新規で作成します。　", "Q513_1010p_cfg_File_2",
                          MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 SAVE_ini_File()
+                Created = File.Exists(Application.StartupPath + "\Q513_1010p.cfg")
 
             End If
         Finally
-            ' SR stays Nothing only when the file could not be opened, so the settings are read
-            ' again from the file the Catch block had SAVE_ini_File write.
-            If SR Is Nothing Then
+            ' SR stays Nothing only when the file could not be opened. The settings are read again
+            ' only from a file the Catch block had SAVE_ini_File write; a file that exists but
+            ' cannot be opened is not retried. A reader left open by a failed line is closed.
+            If SR Is Nothing And Created Then
                 LOAD_ini_File()
+            ElseIf SR IsNot Nothing Then
+                SR.Dispose()
             End If
         End Try
     End Sub

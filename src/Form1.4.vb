@@ -9,8 +9,9 @@ Partial Public Class Form1
     Private Sub SAVE_ini_File()
         Dim fname As String
         fname = Application.StartupPath & "\Q513_1010p.cfg" 'file name
-        Dim objWriter As New System.IO.StreamWriter(fname)
+        Dim objWriter As System.IO.StreamWriter = Nothing
         Try
+            objWriter = New System.IO.StreamWriter(fname)
             objWriter.WriteLine("[Window_Position]")
             objWriter.WriteLine("Left=" & Me.Left)
             objWriter.WriteLine("Top=" & Me.Top)
@@ -36,7 +37,8 @@ Partial Public Class Form1
             objWriter.WriteLine("POP_No=" & ComboBox9.Text)
             objWriter.WriteLine("SSL_ON_OFF=" & ComboBox3.Text)
             objWriter.WriteLine("EmailUser=" & TextBox28.Text)
-            objWriter.WriteLine("Pass=" & TextBox23.Text)
+            ' The password is kept encrypted for this user account (DPAPI).
+            objWriter.WriteLine("Pass=" & Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(TextBox23.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)))
             objWriter.WriteLine("PassXX=" & CheckBox5.Checked)
             objWriter.WriteLine("POP3CH=" & CheckBox31.Checked)
             objWriter.WriteLine("Pic1_Pic1=" & TextBox1.Text)
@@ -151,6 +153,8 @@ Partial Public Class Form1
                                                        MessageBoxButtons.OK,
                                                        MessageBoxIcon.Warning,
                                                        MessageBoxDefaultButton.Button1)
+        Finally
+            If objWriter IsNot Nothing Then objWriter.Dispose()
         End Try
     End Sub
 
@@ -204,9 +208,7 @@ Partial Public Class Form1
             OpenFileDialog1.FileName = ""
             result1 = OpenFileDialog1.ShowDialog() 'SHOW 画面
 
-            ' The path is cleared before the result is checked. Cancelling the dialog leaves it
-            ' empty, and an empty Hamlog_hdb is then saved.
-            Hamlog_TextBox1.Text = ""
+            ' Cancelling the dialog keeps the path chosen before.
             If result1 = DialogResult.OK Then
                 Hamlog_TextBox1.Text = OpenFileDialog1.FileName    '選択されたファイル（フルパス）を取得する
             End If
@@ -348,6 +350,7 @@ Partial Public Class Form1
             e.Graphics.DrawLine(myPen, QSL_M1X + 213, QSL_M1Y + 0, QSL_M1X + 213, QSL_M1Y + 50)
             e.Graphics.DrawLine(myPen, QSL_M1X + 310, QSL_M1Y + 0, QSL_M1X + 310, QSL_M1Y + 50)
             myPen.Dispose()
+            brush4.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("P1_QSL_Waku    作画Error:" & ex.Message)
@@ -434,8 +437,11 @@ Partial Public Class Form1
                 Dim F22 As String = Application.StartupPath & "\Q513_QSL.jpg"
                 ' The chosen picture is re-encoded as JPEG into Q513_QSL.jpg in the startup
                 ' folder, which is the default file offered above.
-                Dim b_image As New Bitmap(F11)    'イメージを保存する
+                ' The picture is read from a copy in memory, so the file stays free when it is
+                ' Q513_QSL.jpg itself and is saved over.
+                Dim b_image As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(F11)))    'イメージを保存する
                 b_image.Save(F22.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
+                b_image.Dispose()
                 Refresh()
             End If
 
@@ -589,6 +595,7 @@ Partial Public Class Form1
             QSL_PictureBoxM1.BackColor = Color.White
             Dim font111 As New Font(fon1, fotyp1, fstl1)
             e.Graphics.DrawString("Q", font111, Brushes.Red, 0, 0)
+            font111.Dispose()
 
         Catch ex As Exception
 

@@ -220,9 +220,10 @@ Partial Public Class Form1
             ' A family name not installed on the system makes the Font constructors fall back to
             ' another family rather than throw.
             Dim ff As String = QSL_M_TextBox1.Text
-            ' Non-numeric size text throws here. The Catch then shows a message and nothing is
-            ' drawn for this paint.
-            Dim fs As Single = Convert.ToSingle(QSL_M_TextBox2.Text)
+            ' Non-numeric size text, or a size of zero or less, draws nothing for this paint. A
+            ' message box shown from Paint would come back with every repaint.
+            Dim fs As Single
+            If Not Single.TryParse(QSL_M_TextBox2.Text, fs) OrElse fs <= 0 Then Exit Sub
             Dim fnt1 As System.Drawing.Font = New System.Drawing.Font(ff, fs, fstyle)
             Dim fsColor As System.Drawing.SolidBrush = New System.Drawing.SolidBrush(QSL_M_TextBox3.BackColor)
             ' The comparison is to the exact string "True"; any other text, including an empty
@@ -273,6 +274,7 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(cvs)
             g.DrawString(QSLMy_TextBox1.Text, fnt, Brushes.Black, 0, 0, stf)
             Dim sizef As SizeF = g.MeasureString(QSLMy_TextBox1.Text, fnt, MsgWidth, stf) '描画エリアサイズを返す
+            g.Dispose() : cvs.Dispose() : stf.Dispose() : fnt1.Dispose() : fnt.Dispose() : fsColor.Dispose() : fcolor.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSLMy_PictureBox1_Paint_MyCALL " & vbCrLf & "Error" & ex.Message)
@@ -440,7 +442,8 @@ Partial Public Class Form1
             QSLCof_PictureBox1.Location = New Point(QSL_M1X - 0, QSL_M1Y - 25)
             Dim fstyle As System.Drawing.FontStyle = FontStyle.Regular
             Dim ff As String = QSL_F_TextBox1.Text
-            Dim fs As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim fs As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, fs) OrElse fs <= 0 Then Exit Sub
             Dim fnt1 As System.Drawing.Font = New System.Drawing.Font(ff, fs, fstyle)
             Dim fsColor As System.Drawing.SolidBrush = New System.Drawing.SolidBrush(QSL_F_TextBox3.BackColor)
             If QSL_F_TextBox4.Text = "True" Then   ' 太文字
@@ -484,6 +487,7 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(cvs)
             g.DrawString(QSLCof_TextBox1.Text, fnt, Brushes.Black, 0, 0, stf)
             Dim sizef As SizeF = g.MeasureString(QSLCof_TextBox1.Text, fnt, MsgWidth, stf) '描画エリアサイズを返す
+            g.Dispose() : cvs.Dispose() : stf.Dispose() : fnt1.Dispose() : fnt.Dispose() : fsColor.Dispose() : fcolor.Dispose()
         Catch ex As Exception
             MessageBox.Show("QSLCof_PictureBox1_Paint_Conf " & vbCrLf & "Error" & ex.Message)
         End Try
@@ -548,7 +552,8 @@ Partial Public Class Form1
             QSLUr_PictureBox1.Location = New Point(QSL_M1X + 0, QSL_M1Y - 50)
             Dim fstyle As System.Drawing.FontStyle = FontStyle.Regular
             Dim ff As String = QSL_F_TextBox1.Text
-            Dim fs As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim fs As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, fs) OrElse fs <= 0 Then Exit Sub
             Dim fnt1 As System.Drawing.Font = New System.Drawing.Font(ff, fs, fstyle)
             Dim fsColor As System.Drawing.SolidBrush = New System.Drawing.SolidBrush(QSL_F_TextBox3.BackColor)
             If QSL_F_TextBox4.Text = "True" Then   ' 太文字
@@ -593,6 +598,7 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(cvs)
             g.DrawString("ToRadio　" & QSLUr_TextBox1.Text & "  ", fnt, Brushes.Black, 0, 0, stf)
             Dim sizef As SizeF = g.MeasureString("ToRadio　" & QSLUr_TextBox1.Text & "  ", fnt, MsgWidth, stf) '描画エリアサイズを返す
+            g.Dispose() : cvs.Dispose() : stf.Dispose() : fnt1.Dispose() : fnt.Dispose() : fsColor.Dispose() : fcolor.Dispose()
         Catch ex As Exception
             MessageBox.Show("QSLUr_PictureBox1_Paint_DATE " & vbCrLf & "Error" & ex.Message)
         End Try

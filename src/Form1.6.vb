@@ -83,9 +83,10 @@ Partial Public Class Form1
             Dim fonts As FontStyle = FontStyle.Regular
             Dim fontn As String = QSL_F_TextBox1.Text
             ' The size text is parsed with the current culture. Empty or non-numeric text, or a
-            ' size of zero or less when the Font is built, throws. The error is reported by the
-            ' catch below on every repaint until the text is corrected.
-            Dim fonts2 As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            ' size of zero or less, leaves the field undrawn until the text is corrected; a
+            ' message box shown from Paint would come back with every repaint.
+            Dim fonts2 As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, fonts2) OrElse fonts2 <= 0 Then Exit Sub
 
             Dim myFont = New Font(fontn, fonts2, fonts)
 
@@ -164,6 +165,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox1.Text, font2, Brushes.Black, 0, 0, sf)
 
             Dim strSize As SizeF = g.MeasureString(QSL_TextBox1.Text, font2, fmtflags, sf)
+            g.Dispose() : b.Dispose() : sf.Dispose() : myFont.Dispose() : font2.Dispose() : myBrush1.Dispose() : myBrush.Dispose()
 
         Catch ex As Exception
 
@@ -266,7 +268,8 @@ Partial Public Class Form1
 
             Dim fonts As FontStyle = FontStyle.Regular
             Dim fontn As String = QSL_F_TextBox1.Text
-            Dim fonts2 As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim fonts2 As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, fonts2) OrElse fonts2 <= 0 Then Exit Sub
 
             Dim myFont = New Font(fontn, fonts2, fonts)
 
@@ -332,6 +335,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox2.Text, font2, Brushes.Black, 0, 0, sf)
 
             Dim strSize As SizeF = g.MeasureString(QSL_TextBox2.Text, font2, fmtflags, sf)
+            g.Dispose() : b.Dispose() : sf.Dispose() : myFont.Dispose() : font2.Dispose() : myBrush1.Dispose() : myBrush.Dispose()
 
         Catch ex As Exception
 
@@ -423,7 +427,8 @@ Partial Public Class Form1
 
             Dim fonts As FontStyle = FontStyle.Regular
             Dim fontn As String = QSL_F_TextBox1.Text
-            Dim fonts2 As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim fonts2 As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, fonts2) OrElse fonts2 <= 0 Then Exit Sub
 
             Dim myFont = New Font(fontn, fonts2, fonts)
 
@@ -489,6 +494,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox3.Text, font2, Brushes.Black, 0, 0, sf)
 
             Dim strSize As SizeF = g.MeasureString(QSL_TextBox3.Text, font2, fmtflags, sf)
+            g.Dispose() : b.Dispose() : sf.Dispose() : myFont.Dispose() : font2.Dispose() : myBrush1.Dispose() : myBrush.Dispose()
 
         Catch ex As Exception
 
@@ -580,7 +586,8 @@ Partial Public Class Form1
 
             Dim fonts As FontStyle = FontStyle.Regular
             Dim fontn As String = QSL_F_TextBox1.Text
-            Dim fonts2 As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim fonts2 As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, fonts2) OrElse fonts2 <= 0 Then Exit Sub
 
             Dim myFont = New Font(fontn, fonts2, fonts)
 
@@ -646,6 +653,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox4.Text, font2, Brushes.Black, 0, 0, sf)
 
             Dim strSize As SizeF = g.MeasureString(QSL_TextBox4.Text, font2, fmtflags, sf)
+            g.Dispose() : b.Dispose() : sf.Dispose() : myFont.Dispose() : font2.Dispose() : myBrush1.Dispose() : myBrush.Dispose()
 
         Catch ex As Exception
 
@@ -735,7 +743,8 @@ Partial Public Class Form1
 
             Dim fonts As FontStyle = FontStyle.Regular
             Dim fontn As String = QSL_F_TextBox1.Text
-            Dim fonts2 As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim fonts2 As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, fonts2) OrElse fonts2 <= 0 Then Exit Sub
 
             Dim myFont = New Font(fontn, fonts2, fonts)
 
@@ -801,6 +810,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox5.Text, font2, Brushes.Black, 0, 0, sf)
 
             Dim strSize As SizeF = g.MeasureString(QSL_TextBox5.Text, font2, fmtflags, sf)
+            g.Dispose() : b.Dispose() : sf.Dispose() : myFont.Dispose() : font2.Dispose() : myBrush1.Dispose() : myBrush.Dispose()
 
         Catch ex As Exception
 

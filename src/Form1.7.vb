@@ -49,9 +49,10 @@ Partial Public Class Form1
             Dim qslrsty As System.Drawing.FontStyle
             qslrsty = Drawing.FontStyle.Regular
             Dim name As String = QSL_F_TextBox1.Text
-            ' Empty or non-numeric text throws here, and the catch shows a message instead of
-            ' drawing. The Font constructor also rejects a size of zero or less.
-            Dim size As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            ' Empty or non-numeric text, or a size of zero or less, which the Font constructor
+            ' rejects, draws nothing; a message box from Paint would come back with every repaint.
+            Dim size As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, size) OrElse size <= 0 Then Exit Sub
             Dim qslfont As New Drawing.Font(name, size, qslrsty)
             Dim cls As New SolidBrush(QSL_F_TextBox3.BackColor)
 
@@ -121,6 +122,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox11.Text, gFont, Brushes.Black, 0, 0, sf)
             '文字列を表示するのに必要な幅と高さを取得する
             Dim size1 As SizeF = g.MeasureString(QSL_TextBox11.Text, gFont, gWidth, sf)
+            g.Dispose() : bmp.Dispose() : sf.Dispose() : qslfont.Dispose() : gFont.Dispose() : cls.Dispose() : cls_haikei.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox11_Paint_DATE " & vbCrLf & "Error" & ex.Message)
@@ -203,7 +205,8 @@ Partial Public Class Form1
             Dim qslrsty As System.Drawing.FontStyle
             qslrsty = Drawing.FontStyle.Regular
             Dim name As String = QSL_F_TextBox1.Text
-            Dim size As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim size As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, size) OrElse size <= 0 Then Exit Sub
             Dim qslfont As New Drawing.Font(name, size, qslrsty)
             Dim cls As New SolidBrush(QSL_F_TextBox3.BackColor)
 
@@ -257,6 +260,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox12.Text, gFont, Brushes.Black, 0, 0, sf)
             '文字列を表示するのに必要な幅と高さを取得する
             Dim size1 As SizeF = g.MeasureString(QSL_TextBox12.Text, gFont, gWidth, sf)
+            g.Dispose() : bmp.Dispose() : sf.Dispose() : qslfont.Dispose() : gFont.Dispose() : cls.Dispose() : cls_haikei.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox12_Paint_TIME 23:23  " & vbCrLf & "Error" & ex.Message)
@@ -328,7 +332,8 @@ Partial Public Class Form1
             Dim qslrsty As System.Drawing.FontStyle
             qslrsty = Drawing.FontStyle.Regular
             Dim name As String = QSL_F_TextBox1.Text
-            Dim size As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim size As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, size) OrElse size <= 0 Then Exit Sub
             Dim qslfont As New Drawing.Font(name, size, qslrsty)
             Dim cls As New SolidBrush(QSL_F_TextBox3.BackColor)
 
@@ -390,6 +395,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox13.Text, gFont, Brushes.Black, 0, 0, sf)
             '文字列を表示するのに必要な幅と高さを取得する
             Dim size1 As SizeF = g.MeasureString(QSL_TextBox13.Text, gFont, gWidth, sf)
+            g.Dispose() : bmp.Dispose() : sf.Dispose() : qslfont.Dispose() : gFont.Dispose() : cls.Dispose() : cls_haikei.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox13_Paint_+15dB " & vbCrLf & "Error" & ex.Message)
@@ -462,7 +468,8 @@ Partial Public Class Form1
             Dim qslrsty As System.Drawing.FontStyle
             qslrsty = Drawing.FontStyle.Regular
             Dim name As String = QSL_F_TextBox1.Text
-            Dim size As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim size As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, size) OrElse size <= 0 Then Exit Sub
             Dim qslfont As New Drawing.Font(name, size, qslrsty)
             Dim cls As New SolidBrush(QSL_F_TextBox3.BackColor)
 
@@ -524,6 +531,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox14.Text, gFont, Brushes.Black, 0, 0, sf)
             '文字列を表示するのに必要な幅と高さを取得する
             Dim size1 As SizeF = g.MeasureString(QSL_TextBox14.Text, gFont, gWidth, sf)
+            g.Dispose() : bmp.Dispose() : sf.Dispose() : qslfont.Dispose() : gFont.Dispose() : cls.Dispose() : cls_haikei.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox14_Paint_7.110MHz " & vbCrLf & "Error" & ex.Message)
@@ -599,7 +607,8 @@ Partial Public Class Form1
             Dim qslrsty As System.Drawing.FontStyle
             qslrsty = Drawing.FontStyle.Regular
             Dim name As String = QSL_F_TextBox1.Text
-            Dim size As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            Dim size As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, size) OrElse size <= 0 Then Exit Sub
             Dim qslfont As New Drawing.Font(name, size, qslrsty)
             Dim cls As New SolidBrush(QSL_F_TextBox3.BackColor)
 
@@ -653,6 +662,7 @@ Partial Public Class Form1
             g.DrawString(QSL_TextBox15.Text, gFont, Brushes.Black, 0, 0, sf)
             '文字列を表示するのに必要な幅と高さを取得する
             Dim size1 As SizeF = g.MeasureString(QSL_TextBox15.Text, gFont, gWidth, sf)
+            g.Dispose() : bmp.Dispose() : sf.Dispose() : qslfont.Dispose() : gFont.Dispose() : cls.Dispose() : cls_haikei.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSL_PictureBox15_Paint_FT8 " & vbCrLf & "Error" & ex.Message)

@@ -111,8 +111,10 @@ Partial Public Class Form1
 
             Dim FontSytle As FontStyle = FontStyle.Regular
             Dim FontName As String = QSL_F_TextBox1.Text
-            ' Text that is not a number throws here and ends up in the message box below.
-            Dim FontSize As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            ' Text that is not a positive number draws nothing, rather than a message box that
+            ' each repaint would show again.
+            Dim FontSize As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
             Dim myFont_Base As New Font(FontName, FontSize, FontStyle.Regular)
             Dim myBrush As New SolidBrush(QSL_F_TextBox3.BackColor)
 
@@ -185,6 +187,7 @@ Partial Public Class Form1
                              0, 0, sf)
 
             Dim kyoyou_QSL_F As System.Drawing.SizeF = graphics_QSL_F.MeasureString(TenString, Myfont_x, DText_width, sf)
+            graphics_QSL_F.Dispose() : QSL_F_Bitmap.Dispose() : sf.Dispose() : myFont_Base.Dispose() : Myfont_x.Dispose() : myBrush.Dispose() : MyBrush_F.Dispose()
 
         Catch ex As Exception
 
@@ -333,7 +336,8 @@ QSL_Font_Color, QSL_Waku_Color, QSL_Waku_M, QSL_Waku_P})
 
             Dim FontSytle As FontStyle = FontStyle.Regular
             Dim FontName As String = QSL_R_TextBox1.Text
-            Dim FontSize As Single = Convert.ToSingle(QSL_R_TextBox2.Text)
+            Dim FontSize As Single
+            If Not Single.TryParse(QSL_R_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
             Dim myFont_Base As New Font(FontName, FontSize, FontStyle.Regular)
             Dim myBrush As New SolidBrush(QSL_R_TextBox3.BackColor)
 
@@ -399,6 +403,7 @@ QSL_Font_Color, QSL_Waku_Color, QSL_Waku_M, QSL_Waku_P})
                              0, 0, sf)
 
             Dim kyoyou_QSL_R As System.Drawing.SizeF = graphics_QSL_R.MeasureString(TenString, Myfont_X, DText_width, sf)
+            graphics_QSL_R.Dispose() : QSL_R_Bitmap.Dispose() : sf.Dispose() : myFont_Base.Dispose() : Myfont_X.Dispose() : myBrush.Dispose() : MyBrush_R.Dispose()
 
         Catch ex As Exception
 
@@ -684,7 +689,8 @@ QSLRem_Font_Color, QSLRem_Waku_Color, QSLRem_Waku_P, QSLRem_Waku_M})
 
             Dim FontSytle As FontStyle = FontStyle.Regular
             Dim FontName As String = QSL_J_TextBox1.Text
-            Dim FontSize As Single = Convert.ToSingle(QSL_J_TextBox2.Text)
+            Dim FontSize As Single
+            If Not Single.TryParse(QSL_J_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
             Dim myFont_Base As New Font(FontName, FontSize, FontStyle.Regular)
             Dim myBrush As New SolidBrush(QSL_J_TextBox3.BackColor)
 
@@ -750,6 +756,7 @@ QSLRem_Font_Color, QSLRem_Waku_Color, QSLRem_Waku_P, QSLRem_Waku_M})
                              0, 0, sf)
 
             Dim kyoyou_QSL_J As System.Drawing.SizeF = graphics_QSL_J.MeasureString(TenString, Myfont_x, DText_width, sf)
+            graphics_QSL_J.Dispose() : QSL_J_Bitmap.Dispose() : sf.Dispose() : myFont_Base.Dispose() : Myfont_x.Dispose() : myBrush.Dispose() : MyBrush_JCC.Dispose()
 
         Catch ex As Exception
 

@@ -16,9 +16,10 @@ Partial Public Class Form1
 
             Dim QSL_F_Style As System.Drawing.FontStyle = FontStyle.Regular
             Dim QSL_F_NUM1 As String = (QSL_F_TextBox1.Text)
-            ' Non-numeric size text makes this throw, and the catch below reports it in a message
-            ' box.
-            Dim QSL_F_NUM2 As Single = Convert.ToSingle(QSL_F_TextBox2.Text)
+            ' Non-numeric size text, or a size of zero or less, draws nothing, rather than a
+            ' message box that each repaint would show again.
+            Dim QSL_F_NUM2 As Single
+            If Not Single.TryParse(QSL_F_TextBox2.Text, QSL_F_NUM2) OrElse QSL_F_NUM2 <= 0 Then Exit Sub
 
             Dim myFont As System.Drawing.Font = New System.Drawing.Font(QSL_F_NUM1, QSL_F_NUM2, QSL_F_Style)
             Dim textColor As New SolidBrush(QSL_F_TextBox3.BackColor)
@@ -72,6 +73,7 @@ Partial Public Class Form1
             Dim g1 As Graphics = Graphics.FromImage(bmp)
             g1.DrawString(QSLGL_TextBox1.Text, f1, Brushes.Black, 0, 0, sf)
             Dim bounds As SizeF = g1.MeasureString(QSLGL_TextBox1.Text, f1, layoutWidth, sf)
+            g1.Dispose() : bmp.Dispose() : sf.Dispose() : myFont.Dispose() : f1.Dispose() : textColor.Dispose() : edgeColor.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("QSLGL_PictureBox1_Paint_DATE " & vbCrLf & "Error" & ex.Message)
@@ -131,7 +133,7 @@ Partial Public Class Form1
             MessageBox.Show("QSLGL_PictureBox1_Mouse_Move" & vbCrLf & "Error" & ex.Message)
         End Try
     End Sub
-    Private Sub QSLGL_CheckBox1_MouseClick(sender As Object, e As EventArgs) Handles QSLGL_CheckBox1.MouseClick
+    Private Sub QSLGL_CheckBox1_MouseClick(sender As Object, e As EventArgs) Handles QSLGL_CheckBox1.CheckedChanged
 
         If QSLGL_CheckBox1.Checked = True Then
             QSLGL_PictureBox1.Visible = True

@@ -155,7 +155,7 @@ Partial Public Class Form1
     ''' This reads the key's physical state at the moment of the call, not from the message queue.
     ''' The high-order bit of the result is set while the key is down.
     ''' </summary>
-    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Long) As Integer
+    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Integer
 
     ''' <summary>
     ''' FindWindowA searches only top-level windows and returns 0 when none match, so check for 0

@@ -51,11 +51,12 @@ Public Class HamlogTests
     End Sub
 
     <Fact>
-    Public Sub QslInSendsCommand21ToHamlog()
+    Public Sub QslInSendsCommand21ToHamlogAndBringsItForward()
         Dim form = Open(Settings)
         form.ComboBox1.Text = "P"
         Dim log = StandardError(Sub() Click(form.Button25))
         Assert.Contains("TThwin: command 21 ""%(l)P""", log)
+        Assert.Contains("TThwin: brought to the front", log)
         form.Dispose()
     End Sub
 End Class

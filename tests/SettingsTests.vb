@@ -10,9 +10,11 @@ Public Class SettingsTests
         form.Close()
         Dim saved = File.ReadAllLines(Cfg)
         Assert.Contains("QSL_Rem1Y=45", saved)
+        Assert.DoesNotContain(saved, Function(line) line.StartsWith("Pass=") And line.Contains("secret"))
 
         form = Open(saved)
         Assert.Equal("smtp.example.jp", form.TextBox21.Text)
+        Assert.Equal("secret", form.TextBox23.Text)
         Assert.Equal(New Point(130, 45), form.QSLRem_PictureBox1.Location)
         Assert.Equal(New Point(60, 300), form.QSL_PictureBoxM1.Location)
         Assert.True(form.QSLRig_RadioButton2.Checked)
@@ -20,7 +22,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub HamlogSetTakesTheChosenHdbAndCancelLeavesItEmpty()
+    Public Sub HamlogSetTakesTheChosenHdbAndCancelKeepsIt()
         Dim hdb As String = Path.Combine(Path.GetTempPath(), "Hamlogw.hdb")
         File.WriteAllText(hdb, "")
         Dim form = Open(Settings)
@@ -31,7 +33,7 @@ Public Class SettingsTests
         Answer = Nothing
         Click(form.Button1)
         Pump(200)
-        Assert.Equal("", form.Hamlog_TextBox1.Text)
+        Assert.Equal(hdb, form.Hamlog_TextBox1.Text)
         form.Dispose()
     End Sub
 

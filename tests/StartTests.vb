@@ -1,7 +1,8 @@
 Public Class StartTests
     <Fact>
     Public Sub LoadsTheCfgOntoTheForm()
-        Dim form = Open({"MyCALL=JA1XYZ", "EmailSMTP=smtp.example.jp", "QSL_Rem1X=120", "QSL_Rem1Y=40", "QSL_M1X=80", "QSL_M1Y=260", "PassXX=True"})
+        Dim form = Open({"MyCALL=JA1XYZ", "EmailSMTP=smtp.example.jp", "QSL_Rem1X=120", "QSL_Rem1Y=40", "QSL_M1X=80", "QSL_M1Y=260", "PassXX=True",
+                         "QSL_Font_2=", "Rem_Font_2=big"})
         Assert.Equal("JA1XYZ", form.QSLMy_TextBox1.Text)
         Assert.Equal("smtp.example.jp", form.TextBox21.Text)
         Assert.Equal(New Point(120, 40), form.QSLRem_PictureBox1.Location)
@@ -9,6 +10,18 @@ Public Class StartTests
         Assert.Equal("X"c, form.TextBox23.PasswordChar)
         Assert.Empty(Messages)
         form.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub StartsWhenAnotherProgramHoldsTheCfg()
+        Open(Settings).Dispose()
+        Using held As New FileStream(Cfg, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            Dim form As New Form1()
+            form.Show()
+            Pump(300)
+            Assert.NotEqual("JA1XYZ", form.QSLMy_TextBox1.Text)
+            form.Dispose()
+        End Using
     End Sub
 
     <Fact>

@@ -3,7 +3,7 @@
  *   FindWindowA         HAMLOG runs when the file named by HAMLOG_QSO exists; class "TThwin" is it.
  *   SendMessageA        WM_COPYDATA commands to HAMLOG, logged on stderr; command 118 answers with
  *                       the contact in HAMLOG_QSO, one field a line, sent back to the caller's window.
- *   SetForegroundWindow non-zero for a window.
+ *   SetForegroundWindow non-zero for a window; bringing HAMLOG's forward is logged on stderr.
  * The answer goes through Mono's own System.Windows.Forms.XplatUI.SendMessage, found with the Mono
  * embedding API in the calling thread's domain, so it reaches Form1.WndProc as HAMLOG's reply would. */
 #include <dlfcn.h>
@@ -36,6 +36,7 @@ int32_t FindWindowA(const char *class_name, const char *window_name) {
 }
 
 int32_t SetForegroundWindow(int32_t window) {
+    if (window == HAMLOG_WINDOW) fprintf(stderr, "TThwin: brought to the front\n");
     return window != 0;
 }
 
