@@ -161,7 +161,7 @@ Partial Public Class Form1
             Dim yesno As Integer = SendMessage(CType(hw_tt, Integer), WM_COPYDATA, CType(Handle, Integer), cds)
             SetForegroundWindow(hw_tt)
             If yesno > 0 Then SetForegroundWindow(hw_tt)
-            Sleep(THW_Get_CALL)
+            Sleep(100)
 
             ' SendKeys goes to whichever window has focus. Hamlog must therefore be in front, and
             ' the waits must give it time to open each dialog. In SendKeys notation "%(l)" is
@@ -169,7 +169,7 @@ Partial Public Class Form1
             SendKeys.Send("%(l)" + ComboBox1.Text)  'Hamlogの編集状態解除(推測)  最後の Contorol キーが引っ掛かる場合あり
             Sleep(500)
             SendKeys.Send(vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf & vbCrLf)
-            Sleep(THW_Get_CALL)
+            Sleep(100)
             SendKeys.Send("%(y)")
             Sleep(500)
             SetForegroundWindow(hw_tt)
@@ -551,7 +551,7 @@ Partial Public Class Form1
             ' step, and the progress bar is emptied.
             HamlogGet_Button1.BackColor = Color.Yellow
             '「QSLp Mail」のステップと数値を決める ProgressBar1
-            ProgressBar1.Maximum = THW_QSL                                                '最大値
+            ProgressBar1.Maximum = 10                                                '最大値
             ProgressBar1.Minimum = 0                                                                '最小値
             ProgressBar1.Step = 1                                                                       'STEP
             ProgressBar1.Value = 0                                                                       'Value　現在値
@@ -569,12 +569,12 @@ Partial Public Class Form1
         EmailUP_Button1.ForeColor = Color.Black
 
         '「QSLp Mail」のステップと数値を決める ProgressBar1
-        ProgressBar1.Maximum = THW_QSL                                                '最大値
+        ProgressBar1.Maximum = 10                                                '最大値
         ProgressBar1.Minimum = 0                                                               '最小値
         ProgressBar1.Step = 1                                                                  'STEP
         ProgressBar1.Value = 0                                                               'Value　現在値
-        ' Values 1 to 5 are set on the bar before THW_QSL is reached. THW_QSL must therefore be at
-        ' least 5, or setting Value throws ArgumentOutOfRangeException.
+        ' Values 1 to 5 are set on the bar before the maximum, 10, is reached. The maximum must
+        ' therefore be at least 5, or setting Value throws ArgumentOutOfRangeException.
         ProgressBar1.Value = 1
         ProgressBar1.Refresh()
         Sleep(300)
@@ -585,7 +585,7 @@ Partial Public Class Form1
         Try
             EmailUP_Button1.BackColor = Color.LightGray
             EmailUP_Button1.Refresh()
-            ProgressBar1.Value = THW_QSL
+            ProgressBar1.Value = 10
             ProgressBar1.Refresh()
             Sleep(1000)
             ProgressBar1.Value = 0
@@ -639,7 +639,7 @@ Partial Public Class Form1
                 ' afterwards.
                 PictureBox7.Image = PictureBox1.Image
                 ProgressBar1.Value = 5 : ProgressBar1.Refresh()
-                Call Sleep(THW_Get_CALL)
+                Call Sleep(100)
                 Call QSLpEmailStart()
                 PictureBox1.Image = PictureBox7.Image
             End If

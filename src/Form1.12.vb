@@ -34,9 +34,9 @@ Partial Public Class Form1
             Me.ProgressBar1.Value = 9
             ProgressBar1.Refresh()
 
-            ' Pauses for THW_Get_CALL ms (100) so the progress bar is seen before the blocking
+            ' Pauses for 100 ms so the progress bar is seen before the blocking
             ' send.
-            System.Threading.Thread.Sleep(THW_Get_CALL)
+            System.Threading.Thread.Sleep(100)
         Catch ex As Exception
             MessageBox.Show("QSLp Email START            Error ! !" & "QSLpEmailStart()" & vbCrLf & "Error:" & ex.Message)
         End Try
@@ -50,7 +50,7 @@ Partial Public Class Form1
 
         Me.ProgressBar1.Value = 10
         Me.Refresh()
-        System.Threading.Thread.Sleep(THW_Get_CALL)
+        System.Threading.Thread.Sleep(100)
 
     End Sub
 

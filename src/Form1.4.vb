@@ -263,9 +263,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub QSLMy_TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles QSLMy_TextBox1.KeyPress
-        ' The length limit is reapplied from THW_QTH on every key press, so a change to THW_QTH
-        ' takes effect at the next key.
-        QSLMy_TextBox1.MaxLength = THW_QTH
+        ' The 12-character limit is reapplied on every key press.
+        QSLMy_TextBox1.MaxLength = 12
         ' Only 0–9, uppercase A–Z, "/" and Backspace pass. Lowercase, Enter and every other key
         ' character show the message and are dropped through e.Handled.
         If e.KeyChar < "0" Or e.KeyChar > "9" Then              '0～9しか入力できない

@@ -435,7 +435,7 @@ Partial Public Class Form1
     Private Sub QSLCof_PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles QSLCof_PictureBox1.Paint
         Try
             QSLCof_PictureBox1.Width = 150
-            QSLCof_PictureBox1.Height = THW_TEISEI
+            QSLCof_PictureBox1.Height = 20
             ' The confirmation label is placed 25 pixels above the point stored from
             ' QSL_PictureBoxM1. It follows that box on every paint rather than keeping its own
             ' position.
@@ -545,7 +545,7 @@ Partial Public Class Form1
     Private Sub QSLUr_PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles QSLUr_PictureBox1.Paint
         Try
             QSLUr_PictureBox1.Width = 180
-            QSLUr_PictureBox1.Height = THW_TEISEI
+            QSLUr_PictureBox1.Height = 20
             ' This label sits 50 pixels above the stored point, which is 25 above the confirmation
             ' label. Example: with QSL_M1X=100 and QSL_M1Y=225 it is placed at (100,175), with the
             ' confirmation label at (100,200).

@@ -70,10 +70,10 @@ Partial Public Class Form1
 
         Try
 
-            ' The width is fixed for each field and the height is shared through THW_TEISEI. Text
+            ' The width is fixed for each field and the height is 20 for all. Text
             ' or outline that goes past the box edge is clipped.
             QSL_PictureBox1.Width = 50
-            QSL_PictureBox1.Height = THW_TEISEI
+            QSL_PictureBox1.Height = 20
             ' The date box is placed relative to the shared anchor (QSL_M1X, QSL_M1Y), not stored
             ' on its own. MouseUp and MouseMove subtract the same 25 and 3, so any change here
             ' must be made there too. For example, if the box is dropped at (125, 53), the anchor
@@ -261,7 +261,7 @@ Partial Public Class Form1
         Try
 
             QSL_PictureBox2.Width = 47
-            QSL_PictureBox2.Height = THW_TEISEI
+            QSL_PictureBox2.Height = 20
             ' The time field sits 95 right of the anchor. For example, an anchor of (100, 50) puts
             ' this box at (195, 53). MouseUp and MouseMove subtract the same 95 and 3.
             QSL_PictureBox2.Location = New Point(QSL_M1X + 95, QSL_M1Y + 3)
@@ -420,7 +420,7 @@ Partial Public Class Form1
         Try
 
             QSL_PictureBox3.Width = 55
-            QSL_PictureBox3.Height = THW_TEISEI
+            QSL_PictureBox3.Height = 20
             ' The signal report field sits 155 right of the anchor. MouseUp and MouseMove subtract
             ' the same 155 and 3.
             QSL_PictureBox3.Location = New Point(QSL_M1X + 155, QSL_M1Y + 3)
@@ -579,7 +579,7 @@ Partial Public Class Form1
         Try
 
             QSL_PictureBox4.Width = 53
-            QSL_PictureBox4.Height = THW_TEISEI
+            QSL_PictureBox4.Height = 20
             ' The band field sits 230 right of the anchor. MouseUp and MouseMove subtract the same
             ' 230 and 3.
             QSL_PictureBox4.Location = New Point(QSL_M1X + 230, QSL_M1Y + 3)
@@ -737,7 +737,7 @@ Partial Public Class Form1
         Try
 
             QSL_PictureBox5.Width = 55
-            QSL_PictureBox5.Height = THW_TEISEI
+            QSL_PictureBox5.Height = 20
             ' The mode field sits 320 right of the anchor. MouseUp subtracts the same 320 and 3.
             QSL_PictureBox5.Location = New Point(QSL_M1X + 320, QSL_M1Y + 3)
 

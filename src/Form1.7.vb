@@ -40,7 +40,7 @@ Partial Public Class Form1
             ' Box 11 spans anchor x+1 to x+86 and box 12 starts at x+90, leaving a 4 pixel gap. A
             ' width above 89 makes the two fields overlap.
             QSL_PictureBox11.Width = 85
-            QSL_PictureBox11.Height = THW_TEISEI
+            QSL_PictureBox11.Height = 20
 
             ' This offset (1, 28) must stay equal to the one subtracted in MouseUP and MouseMove,
             ' or the anchor shifts every time the box is dragged.
@@ -196,7 +196,7 @@ Partial Public Class Form1
 
             ' Box 12 spans anchor x+90 to x+150, and box 13 starts at x+155.
             QSL_PictureBox12.Width = 60
-            QSL_PictureBox12.Height = THW_TEISEI
+            QSL_PictureBox12.Height = 20
 
             ' The offset (90, 28) must match the one subtracted in MouseUP and MouseMove for box
             ' 12.
@@ -323,7 +323,7 @@ Partial Public Class Form1
 
             ' Box 13 spans anchor x+155 to x+210, and box 14 starts at x+215.
             QSL_PictureBox13.Width = 55
-            QSL_PictureBox13.Height = THW_TEISEI
+            QSL_PictureBox13.Height = 20
 
             ' The offset (155, 28) must match the one subtracted in MouseUP and MouseMove for box
             ' 13.
@@ -463,7 +463,7 @@ Partial Public Class Form1
             ' Box 14 spans anchor x+215 to x+308, and box 15 starts at x+325, leaving a 17 pixel
             ' gap.
             QSL_PictureBox14.Width = 93
-            QSL_PictureBox14.Height = THW_TEISEI
+            QSL_PictureBox14.Height = 20
 
             Dim qslrsty As System.Drawing.FontStyle
             qslrsty = Drawing.FontStyle.Regular
@@ -598,7 +598,7 @@ Partial Public Class Form1
 
             ' Box 15 spans anchor x+325 to x+370.
             QSL_PictureBox15.Width = 45
-            QSL_PictureBox15.Height = THW_TEISEI
+            QSL_PictureBox15.Height = 20
 
             ' The offset (325, 28) must match the one subtracted in MouseUP and MouseMove for
             ' box 15.

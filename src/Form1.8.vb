@@ -104,7 +104,7 @@ Partial Public Class Form1
             ' Size and position are set again on every paint. The box therefore always follows
             ' QSL_M1X/QSL_M1Y, so a drag must update those fields or the box snaps back.
             QSLRIG_PictureBox1.Width = 375
-            QSLRIG_PictureBox1.Height = THW_TEISEI
+            QSLRIG_PictureBox1.Height = 20
 
             'QSLユーザー初期値
             QSLRIG_PictureBox1.Location = New Point(QSL_M1X + 1, QSL_M1Y + 53)
@@ -683,7 +683,7 @@ QSLRem_Font_Color, QSLRem_Waku_Color, QSLRem_Waku_P, QSLRem_Waku_M})
             ' Size and position are set again on every paint from QSL_JCC1X/QSL_JCC1Y, so a drag
             ' must keep those fields up to date.
             QTH_PictureBox1.Width = 350
-            QTH_PictureBox1.Height = THW_TEISEI
+            QTH_PictureBox1.Height = 20
 
             QTH_PictureBox1.Location = New Point(QSL_JCC1X, QSL_JCC1Y)
 

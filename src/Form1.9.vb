@@ -7,8 +7,8 @@ Partial Public Class Form1
     Private Sub QSLGL_PictureBox1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles QSLGL_PictureBox1.Paint
         Try
             '-------------------
-            QSLGL_PictureBox1.Width = THW_GetTEISEI 'THW_GetTEISEI
-            QSLGL_PictureBox1.Height = THW_TEISEI 'THW_TEISEI
+            QSLGL_PictureBox1.Width = 120
+            QSLGL_PictureBox1.Height = 20
 
             '-------------------
 
