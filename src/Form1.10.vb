@@ -306,8 +306,8 @@ Partial Public Class Form1
 
             Dim solidBrush2 As New SolidBrush(QSL_F_TextBox3.BackColor)   'FontColor
             '--------------------------------------
-            _pictureLeft = QSLGL_PictureBox1.Location.X
-            _pictureTop = QSLGL_PictureBox1.Location.Y
+            QSL_GL1X = QSLGL_PictureBox1.Location.X
+            QSL_GL1Y = QSLGL_PictureBox1.Location.Y
 
             'Integer
             Dim solidBrush3 As New SolidBrush(QSL_F_TextBox9.BackColor)    'BackColor影の濃さ
@@ -317,10 +317,10 @@ Partial Public Class Form1
             Using font2 As New Font(fontFamilyName2, fontSize2, fontStyle2)
                 For i As Integer = 0 - ShadowWidth2 To ShadowWidth2
                     For j As Integer = 0 - ShadowWidth2 To ShadowWidth2
-                        _graphics.DrawString(QSLGL_TextBox1.Text, font2, solidBrush3, _pictureLeft + i, _pictureTop + j)
+                        _graphics.DrawString(QSLGL_TextBox1.Text, font2, solidBrush3, QSL_GL1X + i, QSL_GL1Y + j)
                     Next j
                 Next i
-                _graphics.DrawString(QSLGL_TextBox1.Text, font2, solidBrush2, _pictureLeft, _pictureTop)
+                _graphics.DrawString(QSLGL_TextBox1.Text, font2, solidBrush2, QSL_GL1X, QSL_GL1Y)
 
             End Using
             font1.Dispose() : solidBrush2.Dispose() : solidBrush3.Dispose()

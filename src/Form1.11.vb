@@ -15,7 +15,7 @@ Partial Public Class Form1
         QSL_PictureBoxM1.Location = New Point(90, 250)
         QSL_JCC1X = 150 : QSL_JCC1Y = 340
         QTH_PictureBox1.Location = New Point(150, 340)
-        _pictureLeft = 370 : _pictureTop = 200
+        QSL_GL1X = 370 : QSL_GL1Y = 200
         QSLGL_PictureBox1.Location = New Point(370, 200)
         QSL_Rem1X = 70 : QSL_Rem1Y = 25
         QSLRem_PictureBox1.Location = New Point(70, 25)

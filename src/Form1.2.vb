@@ -28,8 +28,8 @@ Partial Public Class Form1
     Private QSL_My1Y As Integer = 70
     Private QSL_JCC1X As Integer = 150
     Private QSL_JCC1Y As Integer = 340
-    Private _pictureLeft As Integer = 370
-    Private _pictureTop As Integer = 200
+    Private QSL_GL1X As Integer = 370
+    Private QSL_GL1Y As Integer = 200
     Private QSL_Rem1X As Integer = 70
     Private QSL_Rem1Y As Integer = 250
 
@@ -237,20 +237,20 @@ Partial Public Class Form1
         'JCC_2
         QTH_PictureBox1.Location = New Point(QSL_JCC1X, QSL_JCC1Y)
 
-        If _pictureLeft > 600 Then
-            _pictureLeft = 370
+        If QSL_GL1X > 600 Then
+            QSL_GL1X = 370
         End If
-        If _pictureLeft < 0 Then
-            _pictureLeft = 370
+        If QSL_GL1X < 0 Then
+            QSL_GL1X = 370
         End If
-        If _pictureTop > 420 Then
-            _pictureTop = 200
+        If QSL_GL1Y > 420 Then
+            QSL_GL1Y = 200
         End If
-        If _pictureTop < 100 Then
-            _pictureTop = 200
+        If QSL_GL1Y < 100 Then
+            QSL_GL1Y = 200
         End If
         'JCC_GL
-        QSLGL_PictureBox1.Location = New Point(_pictureLeft, _pictureTop)
+        QSLGL_PictureBox1.Location = New Point(QSL_GL1X, QSL_GL1Y)
 
         If QSL_Rem1X > 600 Then
             QSL_Rem1X = 70

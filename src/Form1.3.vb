@@ -144,11 +144,9 @@ Partial Public Class Form1
 
                     'QSL_GL1
                     Case "QSL_GL1X"
-                        ' The GL position keys feed _pictureLeft and _pictureTop rather than
-                        ' fields named after the key.
-                        _pictureLeft = Lines(1)
+                        QSL_GL1X = Lines(1)
                     Case "QSL_GL1Y"
-                        _pictureTop = Lines(1)
+                        QSL_GL1Y = Lines(1)
 
                     'QSL_Rem1
                     Case "QSL_Rem1X"

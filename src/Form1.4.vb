@@ -75,10 +75,8 @@ Partial Public Class Form1
             objWriter.WriteLine("QSL_My1Y=" & QSL_My1Y)
             objWriter.WriteLine("QSL_JCC1X=" & QSL_JCC1X)
             objWriter.WriteLine("QSL_JCC1Y=" & QSL_JCC1Y)
-            ' The GL entries carry QSLGL_PictureBox1's position, taken from
-            ' _pictureLeft/_pictureTop rather than from QSL_GL1X/Y fields.
-            objWriter.WriteLine("QSL_GL1X=" & _pictureLeft)
-            objWriter.WriteLine("QSL_GL1Y=" & _pictureTop)
+            objWriter.WriteLine("QSL_GL1X=" & QSL_GL1X)
+            objWriter.WriteLine("QSL_GL1Y=" & QSL_GL1Y)
             objWriter.WriteLine("QSL_Rem1X=" & QSL_Rem1X)
             objWriter.WriteLine("QSL_Rem1Y=" & QSL_Rem1Y)
             objWriter.WriteLine("[EOF]")
@@ -170,8 +168,8 @@ Partial Public Class Form1
             QSL_My1Y = QSLMy_PictureBox1.Location.Y
             QSL_JCC1X = QTH_PictureBox1.Location.X
             QSL_JCC1Y = QTH_PictureBox1.Location.Y
-            _pictureLeft = QSLGL_PictureBox1.Location.X
-            _pictureTop = QSLGL_PictureBox1.Location.Y
+            QSL_GL1X = QSLGL_PictureBox1.Location.X
+            QSL_GL1Y = QSLGL_PictureBox1.Location.Y
             QSL_Rem1X = QSLRem_PictureBox1.Location.X
             QSL_Rem1Y = QSLRem_PictureBox1.Location.Y
 

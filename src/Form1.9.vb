@@ -12,7 +12,7 @@ Partial Public Class Form1
 
             '-------------------
 
-            QSLGL_PictureBox1.Location = New Point(_pictureLeft, _pictureTop)
+            QSLGL_PictureBox1.Location = New Point(QSL_GL1X, QSL_GL1Y)
 
             Dim QSL_F_Style As System.Drawing.FontStyle = FontStyle.Regular
             Dim QSL_F_NUM1 As String = (QSL_F_TextBox1.Text)
@@ -103,10 +103,10 @@ Partial Public Class Form1
     Private Sub QSLGL_PictureBox1_MouseUP(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles QSLGL_PictureBox1.MouseUp
         Try
 
-            _pictureLeft = QSLGL_PictureBox1.Location.X
-            _pictureTop = QSLGL_PictureBox1.Location.Y
+            QSL_GL1X = QSLGL_PictureBox1.Location.X
+            QSL_GL1Y = QSLGL_PictureBox1.Location.Y
 
-            QSLGL_PictureBox1.Location = New Point(_pictureLeft, _pictureTop)
+            QSLGL_PictureBox1.Location = New Point(QSL_GL1X, QSL_GL1Y)
 
             ' Redraws the box at its saved position and raises it above overlapping controls.
             QSLGL_PictureBox1.Invalidate()
@@ -123,10 +123,10 @@ Partial Public Class Form1
                 CType(sender, PictureBox).Location = PointToClient(System.Windows.Forms.Cursor.Position) - QSLGL_PictureBox1_NewSize
 
                 ' These fields are saved here because Paint resets Location from them.
-                _pictureLeft = QSLGL_PictureBox1.Location.X
-                _pictureTop = QSLGL_PictureBox1.Location.Y
+                QSL_GL1X = QSLGL_PictureBox1.Location.X
+                QSL_GL1Y = QSLGL_PictureBox1.Location.Y
 
-                QSLGL_PictureBox1.Location = New Point(_pictureLeft, _pictureTop)
+                QSLGL_PictureBox1.Location = New Point(QSL_GL1X, QSL_GL1Y)
             End If
 
         Catch ex As Exception
