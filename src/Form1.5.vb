@@ -426,7 +426,7 @@ Partial Public Class Form1
     ''' This runs on every value change, from the plus and minus items or from the control itself,
     ''' so the outline repaints either way.
     ''' </summary>
-    Private Sub QSL_M_NumericUpDown3_ValueChanged(sender As Object, e As EventArgs) Handles QSLMy_NumericUpDown1.ValueChanged
+    Private Sub QSLMy_NumericUpDown1_ValueChanged(sender As Object, e As EventArgs) Handles QSLMy_NumericUpDown1.ValueChanged
         QSLMy_PictureBox1.Invalidate()
         QSLMy_PictureBox1.BringToFront()
 

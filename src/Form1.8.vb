@@ -299,7 +299,7 @@ QSL_Font_Color, QSL_Waku_Color, QSL_Waku_M, QSL_Waku_P})
 
     End Sub
 
-    Private Sub QSLRig_RadioButton3MouseClick(sender As Object, e As EventArgs) Handles QSLRig_RadioButton3.MouseClick
+    Private Sub QSLRig_RadioButton3_MouseClick(sender As Object, e As EventArgs) Handles QSLRig_RadioButton3.MouseClick
 
         QSLRIG_PictureBox1.Invalidate()
 

@@ -133,7 +133,7 @@ Partial Public Class Form1
             MessageBox.Show("QSLGL_PictureBox1_Mouse_Move" & vbCrLf & "Error" & ex.Message)
         End Try
     End Sub
-    Private Sub QSLGL_CheckBox1_MouseClick(sender As Object, e As EventArgs) Handles QSLGL_CheckBox1.CheckedChanged
+    Private Sub QSLGL_CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles QSLGL_CheckBox1.CheckedChanged
 
         If QSLGL_CheckBox1.Checked = True Then
             QSLGL_PictureBox1.Visible = True
