@@ -158,7 +158,7 @@ Partial Public Class Form1
             cds.cbData = Convert.ToInt32(TextBox128.Text)
             cds.lpData = TextBox19.Text                                                        'TextBox19のデータ受け渡し
 
-            Dim yesno As Integer = SendMessage(CType(hw_tt, Integer), WM_COPYDATA, CType(Handle, Integer), cds)
+            Dim yesno As Integer = SendMessage(hw_tt, WM_COPYDATA, CType(Handle, Integer), cds)
             SetForegroundWindow(hw_tt)
             If yesno > 0 Then SetForegroundWindow(hw_tt)
             Sleep(100)
@@ -223,7 +223,7 @@ Partial Public Class Form1
             ' SendMessage blocks until Hamlog has handled the request. A WM_COPYDATA that Hamlog
             ' sends back meanwhile reaches WndProc first, which is why TextBox19 is read right
             ' after this call.
-            yesno = SendMessage(CType(hw_tt, Integer), WM_COPYDATA, CType(Handle, Integer), cds)
+            yesno = SendMessage(hw_tt, WM_COPYDATA, CType(Handle, Integer), cds)
             'データの取得--------------------------------<
             Dim TextBox7 As String                        'データー取得  行処理開始
             ' The reply has one field per CRLF-terminated line in fixed order. Each step below
@@ -459,7 +459,7 @@ Partial Public Class Form1
             cds.cbData = Convert.ToInt32(TextBox128.Text)
             cds.lpData = TextBox19.Text                                                        'TextBox19のデータ受け渡し
 
-            Dim yesno As Integer = SendMessage(CType(hw_tt, Integer), WM_COPYDATA, CType(Handle, Integer), cds)
+            Dim yesno As Integer = SendMessage(hw_tt, WM_COPYDATA, CType(Handle, Integer), cds)
             SetForegroundWindow(hw_tt)
             SendKeys.Send("{ESC}")
             ' This marks Hamlog as back in edit mode. HamData reads this flag but leaves it
