@@ -222,28 +222,27 @@ Partial Public Class Form1
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         Try
-            ' String.Format with no arguments returns the format unchanged. The stamp is 14
-            ' digits, year through second, and TextBox17 becomes the callsign, an underscore and
-            ' those digits.
-            TimUTC_YMDHMS = DateTime.UtcNow.ToString(String.Format("yyyyMMddHHmmss"))
+            ' The stamp is 14 digits, year through second, and TextBox17 becomes the callsign, an
+            ' underscore and those digits.
+            TimUTC_YMDHMS = DateTime.UtcNow.ToString("yyyyMMddHHmmss")
             TextBox17.Text = QSLMy_TextBox1.Text & "_" & TimUTC_YMDHMS
             TimYMD = TimUTC_YMDHMS
-            TimY = DateTime.UtcNow.ToString(String.Format("yy"))
-            TimYu = DateTime.UtcNow.ToString(String.Format("yyyy"))
-            TimMu = DateTime.UtcNow.ToString(String.Format("MM"))
-            TimDu = DateTime.UtcNow.ToString(String.Format("dd"))
-            TimHu = DateTime.UtcNow.ToString(String.Format("HH"))
-            TimMmu = DateTime.UtcNow.ToString(String.Format("mm"))
-            TimSu = DateTime.UtcNow.ToString(String.Format("ss"))
+            TimY = DateTime.UtcNow.ToString("yy")
+            TimYu = DateTime.UtcNow.ToString("yyyy")
+            TimMu = DateTime.UtcNow.ToString("MM")
+            TimDu = DateTime.UtcNow.ToString("dd")
+            TimHu = DateTime.UtcNow.ToString("HH")
+            TimMmu = DateTime.UtcNow.ToString("mm")
+            TimSu = DateTime.UtcNow.ToString("ss")
 
             Dim dt As DateTime = DateTime.Now
             Console.WriteLine(dt.ToString("yyyy/MM/dd   HH:mm:ss   "))
-            TimYj = DateTime.Now.ToString(String.Format("yyyy"))
-            TimMj = DateTime.Now.ToString(String.Format("MM"))
-            TimDj = DateTime.Now.ToString(String.Format("dd"))
-            TimHj = DateTime.Now.ToString(String.Format("HH"))
-            TimMmj = DateTime.Now.ToString(String.Format("mm"))
-            TimSj = DateTime.Now.ToString(String.Format("ss"))
+            TimYj = DateTime.Now.ToString("yyyy")
+            TimMj = DateTime.Now.ToString("MM")
+            TimDj = DateTime.Now.ToString("dd")
+            TimHj = DateTime.Now.ToString("HH")
+            TimMmj = DateTime.Now.ToString("mm")
+            TimSj = DateTime.Now.ToString("ss")
 
         Catch ex As Exception
         End Try
