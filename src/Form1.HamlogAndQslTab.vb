@@ -591,7 +591,7 @@ Partial Public Class Form1
             ProgressBar1.Value = 0
             Me.Refresh()
             Sleep(300)
-            Dim Qsl_Error As String = Application.StartupPath & "\Email_AD\"             '保存先フォルダ
+            Dim EmailAD_Folder As String = Application.StartupPath & "\Email_AD\"             '保存先フォルダ
 
             If TextBox3.Text = "" Then
                 MessageBox.Show("Pse CALL !  " + vbCrLf + "コールサインが記入されていません ！！")
@@ -608,7 +608,7 @@ Partial Public Class Form1
                         MessageBox.Show("JA9XYZ/3 = NO!    Pse JA9XYZ " + vbCrLf + "Email アドレス登録時 「 / 」 使用はできません。")
                     Else
                         '「/」がない場合の処理　ファイルに書き出し
-                        Dim F1 As New StreamWriter(Qsl_Error & TextBox3.Text, False,
+                        Dim F1 As New StreamWriter(EmailAD_Folder & TextBox3.Text, False,
                                                  System.Text.Encoding.GetEncoding("shift_jis"))
                         ' This overwrites any earlier address for this call sign. Shift_JIS
                         ' matches what EmailAD_QSLpIN reads back.
